@@ -16,10 +16,6 @@ Namespace ASP
 
         Private Shared __PageInspector_EndRenderTracingMethod As System.Reflection.MethodInfo = __PageInspector_LoadHelper("EndRenderTracing")
 
-        Protected Head1 As Global.System.Web.UI.HtmlControls.HtmlHead
-
-        Protected litHead As Global.System.Web.UI.WebControls.Literal
-
         ''' <summary>
         ''' DebuggerNonUserCode makes the debugger step over this constructor.
         ''' </summary>
