@@ -9,7 +9,6 @@ SITE_DIR=$(realpath -m "${3:-site}")
 RUN_DIR=$SITE_DIR/App_Data/run
 
 dotnet build src/App.vbproj -nologo -v:q -p:SiteDir="$SITE_DIR/"
-sed -i "s#SITE_DIR#$SITE_DIR#" "$SITE_DIR/web.config"
 mkdir -p "$SITE_DIR/App_Data/Mail" "$RUN_DIR"
 if [ ! -f "$SITE_DIR/App_Data/database.db" ]; then
     cat "$SITE_DIR/App_Data/schema.sql" "$SITE_DIR/App_Data/seed.sql" | sqlite3 "$SITE_DIR/App_Data/database.db"
