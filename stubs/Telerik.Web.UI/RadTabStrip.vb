@@ -132,6 +132,12 @@ Namespace Telerik.Web.UI
             MyBase.AddAttributesToRender(writer)
         End Sub
 
+        ' Mono indents the text of a multi-line TextBox with the writer's tabs, which the browser
+        ' would post back as part of its value, so the page view's content is written unindented.
+        Protected Overrides Sub RenderContents(ByVal writer As HtmlTextWriter)
+            MyBase.RenderContents(New HtmlTextWriter(writer.InnerWriter, ""))
+        End Sub
+
     End Class
 
 End Namespace
