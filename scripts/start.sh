@@ -16,6 +16,7 @@ fi
 sed "s#SITE_DIR#$SITE_DIR#g; s#RUN_DIR#$RUN_DIR#g; s#HTTP_PORT#$HTTP_PORT#g; s#FASTCGI_PORT#$FASTCGI_PORT#g" conf/nginx.conf > "$RUN_DIR/nginx.conf"
 
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
+trap 'exit 0' TERM INT
 fastcgi-mono-server4 /applications=/:"$SITE_DIR/" /socket=tcp:127.0.0.1:$FASTCGI_PORT > "$RUN_DIR/fastcgi.log" 2>&1 &
 nginx -c "$RUN_DIR/nginx.conf" &
 echo "Open http://127.0.0.1:$HTTP_PORT/admin/passwords/bulkpermissionspasswords.aspx?PasswordListID=1"

@@ -1,0 +1,35 @@
+-- The tests' own rows: the signed-in administrator (corp\jadmin, from web.config) is based at the
+-- remote site 1 and belongs to its Active Directory group 3.
+INSERT INTO SystemSettings VALUES (1, 'Arial', '12px', 'vault@test.local');
+INSERT INTO SiteLocations VALUES (1, 'Remote Office');
+INSERT INTO SiteLocations VALUES (2, 'Far Office');
+INSERT INTO Users VALUES ('corp\jadmin', 'Jane', 'Admin', 'jane@test.local', 1);
+INSERT INTO Users VALUES ('corp\ivan', 'Ivan', 'Inside', 'ivan@test.local', 0);
+INSERT INTO Users VALUES ('corp\ingrid', 'Ingrid', 'Inside', 'ingrid@test.local', 0);
+INSERT INTO Users VALUES ('corp\otto', 'Otto', 'Other', 'otto@test.local', 0);
+INSERT INTO Users VALUES ('corp\rita', 'Rita', 'Remote', 'rita@test.local', 1);
+INSERT INTO Users VALUES ('corp\mara', 'Mara', 'Mover', 'mara@test.local', 0);
+INSERT INTO Users VALUES ('corp\nina', 'Nina', 'Noreport', 'nina@test.local', 0);
+INSERT INTO SecurityAdminRoles VALUES ('corp\jadmin', 'PS Password Lists');
+INSERT INTO SecurityGroups VALUES (1, 'AD Operators', 1, 0);
+INSERT INTO SecurityGroups VALUES (2, 'Local Auditors', 0, 0);
+INSERT INTO SecurityGroups VALUES (3, 'Remote Admins', 1, 1);
+INSERT INTO SecurityGroups VALUES (4, 'Remote Staff', 0, 1);
+INSERT INTO SecurityGroupMembership VALUES (3, 'corp\jadmin');
+INSERT INTO PasswordStrengthPolicy VALUES (1, 1, 1, 1, 1, 12, 1, '25;25;25;25', 'Strong', 0);
+INSERT INTO PasswordLists VALUES (1, 'Test Vault', '\Tests\Test Vault', '', 1);
+INSERT INTO PasswordLists VALUES (2, 'Other List', '\Tests\Other List', '', 1);
+INSERT INTO Passwords VALUES (1, 1, 'Alpha', 'First', '');
+INSERT INTO Passwords VALUES (2, 1, 'Bravo', 'Second', '');
+INSERT INTO Passwords VALUES (3, 1, 'Charlie', 'Third', '');
+INSERT INTO Passwords VALUES (4, 1, 'Delta', 'Fourth', '');
+INSERT INTO Passwords VALUES (5, 2, 'Echo', 'Other list', '');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (1, 1, 'corp\ivan', NULL, 'V');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (2, 1, 'corp\ivan', NULL, 'M');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (1, 1, 'corp\ingrid', NULL, 'V');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (2, 1, 'corp\ingrid', NULL, 'M');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (3, 1, NULL, 1, 'M');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (4, 1, NULL, 2, 'V');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (5, 2, 'corp\ivan', NULL, 'V');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (1, 1, 'corp\mara', NULL, 'M');
+INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (4, 1, 'corp\nina', NULL, 'V');
