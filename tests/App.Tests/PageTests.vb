@@ -6,49 +6,21 @@ Imports System.Net
 <Collection("Site")>
 Public Class PageTests
 
-    Protected ReadOnly Site As SiteFixture
+    Private ReadOnly Site As SiteFixture
 
     Public Sub New(ByVal site As SiteFixture)
         Me.Site = site
     End Sub
 
-    Protected Function OpenPage() As Browser
-        Return New Browser(Site.BaseUrl).Open(SiteFixture.PageUrl(1))
-    End Function
-
-    Protected Shared Function Search(ByVal page As Browser, ByVal text As String) As Browser
-        Return page.Set("SearchTextBox", text).ClickImage("SearchButton")
-    End Function
-
-    Protected Shared Function SearchFor(ByVal page As Browser, ByVal kind As String) As Browser
-        Return page.Set("SearchForRadioButton", kind).PostBack(If(kind = "User", "SearchForRadioButton_0", "SearchForRadioButton_1"))
-    End Function
-
-    Protected Shared Function SelectResult(ByVal page As Browser, ByVal value As String) As Browser
-        Return page.Choose("SearchResultsListBox", value).PostBack("SearchResultsListBox")
-    End Function
-
-    Protected Shared Function ChooseSite(ByVal page As Browser, ByVal siteID As String) As Browser
-        Return page.Choose("Sites", siteID).PostBack("Sites")
-    End Function
-
-    Protected Shared Function ExpiresIn(ByVal page As Browser) As Browser
-        Return page.Set("TimeBasedRadioList", "Expires_In").PostBack("TimeBasedRadioList_1")
-    End Function
-
-    Protected Shared Function ExpiresAt(ByVal page As Browser) As Browser
-        Return page.Set("TimeBasedRadioList", "Expires_At").PostBack("TimeBasedRadioList_2")
-    End Function
-
     <Fact>
     Public Sub OpenPage_ShowsTheListAndTheSites_AndTurnsAwayNonAdministrators()
-        Dim page As Browser = OpenPage()
+        Dim page As Browser = Site.OpenPage()
         Assert.Equal(HttpStatusCode.OK, page.Status)
         Assert.Contains("in the Password List <strong>'Test Vault'</strong>", page.Html)
         Assert.Equal({"Internal", "Remote Office"}, page.Texts("Sites"))
         Site.Execute("DELETE FROM SecurityAdminRoles")
         Try
-            page = OpenPage()
+            page = Site.OpenPage()
             Assert.Equal(HttpStatusCode.Found, page.Status)
             Assert.Equal("/error/nonsecurityadmin.aspx", page.Location)
         Finally
@@ -58,7 +30,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub SearchUsers_ListsTheChosenSitesMatches()
-        Dim page As Browser = Search(OpenPage(), "*")
+        Dim page As Browser = Search(Site.OpenPage(), "*")
         Assert.Equal({"Ingrid Inside", "Ivan Inside", "Mara Mover", "Nina Noreport", "Otto Other"}, page.Texts("SearchResultsListBox"))
         Search(page, "van")
         Assert.Equal({"Ivan Inside"}, page.Texts("SearchResultsListBox"))
@@ -74,7 +46,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub SearchSecurityGroups_TellsActiveDirectoryAndLocalGroupsApart()
-        Dim page As Browser = Search(SearchFor(OpenPage(), "Security Group"), "*")
+        Dim page As Browser = Search(SearchFor(Site.OpenPage(), "Security Group"), "*")
         Dim groups As List(Of ListOption) = page.Options("SearchResultsListBox")
         Assert.Equal({"AD Operators", "Local Auditors"}, groups.Select(Function(o) o.Text))
         Assert.Equal({"Active Directory Security Group", "Local Security Group"}, groups.Select(Function(o) o.ToolTip))
@@ -84,7 +56,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub SwitchSearchFor_ClearsTheLists_AndEnablesViewMembersForGroupsOnly()
-        Dim page As Browser = SelectResult(Search(OpenPage(), "ivan"), "corp\ivan")
+        Dim page As Browser = SelectResult(Search(Site.OpenPage(), "ivan"), "corp\ivan")
         Assert.True(page.IsDisabled("ViewDetailsButton"))
         SearchFor(page, "Security Group")
         For Each list As String In {"SearchResultsListBox", "AvailablePasswordLists", "ViewPasswordsAccessListBox", "ModifyPasswordsAccessListBox"}
@@ -98,7 +70,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub ChangeSite_ClearsTheLists_AndAllowsOnlyViewOffInternal()
-        Dim page As Browser = SelectResult(Search(OpenPage(), "ivan"), "corp\ivan")
+        Dim page As Browser = SelectResult(Search(Site.OpenPage(), "ivan"), "corp\ivan")
         Assert.NotEmpty(page.Options("AvailablePasswordLists"))
         ChooseSite(page, "1")
         Assert.Empty(page.Options("SearchResultsListBox"))
@@ -111,7 +83,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub SelectUserOrGroup_FillsTheListsFromTheirAccess()
-        Dim page As Browser = SelectResult(Search(OpenPage(), "ivan"), "corp\ivan")
+        Dim page As Browser = SelectResult(Search(Site.OpenPage(), "ivan"), "corp\ivan")
         Assert.Equal({"Charlie", "Delta"}, page.Texts("AvailablePasswordLists"))
         Assert.Equal({"Alpha"}, page.Texts("ViewPasswordsAccessListBox"))
         Assert.Equal({"Bravo"}, page.Texts("ModifyPasswordsAccessListBox"))
@@ -123,7 +95,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub GrantAndRevoke_MoveSeveralPasswordsBetweenTheLists()
-        Dim page As Browser = SelectResult(Search(OpenPage(), "otto"), "corp\otto")
+        Dim page As Browser = SelectResult(Search(Site.OpenPage(), "otto"), "corp\otto")
         page.Choose("AvailablePasswordLists", "3", "1").Click("GrantViewButton")
         page.Choose("AvailablePasswordLists", "2", "4").Click("GrantModifyButton")
         Assert.Empty(page.Options("AvailablePasswordLists"))
@@ -138,7 +110,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub TimeBasedAccess_EnablesAndResetsTheFieldsOfTheChosenOption()
-        Dim page As Browser = ExpiresIn(OpenPage())
+        Dim page As Browser = ExpiresIn(Site.OpenPage())
         Assert.False(page.IsDisabled("TBA_Expires_In_Days"))
         Assert.True(page.IsDisabled("TBA_Expires_At_Date"))
         ExpiresAt(page.Set("TBA_Expires_In_Days", "3"))
@@ -153,7 +125,8 @@ Public Class PageTests
     <Fact>
     Public Sub Save_RevokesAndGrantsWithTheTimeBasedOptions_MailsAndReturns()
         Dim mailsBefore As List(Of String) = Site.Mails()
-        Dim page As Browser = ExpiresIn(SelectResult(Search(OpenPage(), "ingrid"), "corp\ingrid"))
+        Dim keptID As Object() = Site.Row("SELECT PasswordACLID FROM PasswordsACL WHERE UserID = 'corp\ingrid' AND PasswordID = 2")
+        Dim page As Browser = ExpiresIn(SelectResult(Search(Site.OpenPage(), "ingrid"), "corp\ingrid"))
         page.Choose("ViewPasswordsAccessListBox", "1").Click("RevokeViewButton")
         page.Choose("AvailablePasswordLists", "3").Click("GrantViewButton")
         page.Set("TBA_Expires_In_Days", "1").Set("TBA_Expires_In_Hours", "2").Set("TBA_Expires_In_Minutes", "30")
@@ -161,6 +134,7 @@ Public Class PageTests
         Assert.Equal(HttpStatusCode.Found, page.Status)
         Assert.EndsWith("default.aspx", page.Location)
         Assert.Equal({"2:M", "3:V"}, Site.Access("UserID", "corp\ingrid"))
+        Assert.Equal(keptID, Site.Row("SELECT PasswordACLID FROM PasswordsACL WHERE UserID = 'corp\ingrid' AND PasswordID = 2"))
         Dim granted As Object() = Site.Row("SELECT ExpiresAt, Notes, OneTimeAccess, ResetOnExpiry, ExpiresOnPasswordChange FROM PasswordsACL WHERE UserID = 'corp\ingrid' AND PasswordID = 3")
         Assert.InRange(Date.Parse(granted(0)), Date.Now.AddMinutes(24 * 60 + 150 - 2), Date.Now.AddMinutes(24 * 60 + 150))
         Assert.Equal({"Covering for leave", True, True, False}, granted.Skip(1))
@@ -173,7 +147,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub Save_RecordsAnExpiryAtTheChosenDateAndTime()
-        Dim page As Browser = ExpiresAt(SelectResult(Search(OpenPage(), "otto"), "corp\otto"))
+        Dim page As Browser = ExpiresAt(SelectResult(Search(Site.OpenPage(), "otto"), "corp\otto"))
         page.Choose("AvailablePasswordLists", "4").Click("GrantModifyButton")
         page.Set("TBA_Expires_At_Date", "2027-01-20").Set("TBA_Expires_At_Time", "14:05").Set("TBA_AccessExpiresOnPasswordChange", "on").PostBack("SaveButton")
         Assert.Equal(HttpStatusCode.Found, page.Status)
@@ -184,7 +158,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub Cancel_ReturnsToTheListWithoutSaving()
-        Dim page As Browser = SelectResult(Search(OpenPage(), "ivan"), "corp\ivan")
+        Dim page As Browser = SelectResult(Search(Site.OpenPage(), "ivan"), "corp\ivan")
         page.Choose("AvailablePasswordLists", "3").Click("GrantViewButton").PostBack("BackButton")
         Assert.Equal(HttpStatusCode.Found, page.Status)
         Assert.EndsWith("default.aspx", page.Location)
@@ -193,10 +167,41 @@ Public Class PageTests
 
     <Fact>
     Public Sub ViewMembers_OfTheSelectedGroup_PostsBack()
-        Dim page As Browser = SelectResult(Search(SearchFor(OpenPage(), "Security Group"), "auditors"), "2").ClickImage("ViewDetailsButton")
+        Dim page As Browser = SelectResult(Search(SearchFor(Site.OpenPage(), "Security Group"), "auditors"), "2").ClickImage("ViewDetailsButton")
         Assert.Equal(HttpStatusCode.OK, page.Status)
         Assert.Equal("2", page.Options("SearchResultsListBox").Single(Function(o) o.Selected).Value)
         Assert.DoesNotContain("Exception", page.Html)
     End Sub
 
 End Class
+
+''' <summary>
+''' What a user does on the page, as the postbacks that the browser sends for it.
+''' </summary>
+Public Module PageSteps
+
+    Function Search(ByVal page As Browser, ByVal text As String) As Browser
+        Return page.Set("SearchTextBox", text).ClickImage("SearchButton")
+    End Function
+
+    Function SearchFor(ByVal page As Browser, ByVal kind As String) As Browser
+        Return page.Set("SearchForRadioButton", kind).PostBack(If(kind = "User", "SearchForRadioButton_0", "SearchForRadioButton_1"))
+    End Function
+
+    Function SelectResult(ByVal page As Browser, ByVal value As String) As Browser
+        Return page.Choose("SearchResultsListBox", value).PostBack("SearchResultsListBox")
+    End Function
+
+    Function ChooseSite(ByVal page As Browser, ByVal siteID As String) As Browser
+        Return page.Choose("Sites", siteID).PostBack("Sites")
+    End Function
+
+    Function ExpiresIn(ByVal page As Browser) As Browser
+        Return page.Set("TimeBasedRadioList", "Expires_In").PostBack("TimeBasedRadioList_1")
+    End Function
+
+    Function ExpiresAt(ByVal page As Browser) As Browser
+        Return page.Set("TimeBasedRadioList", "Expires_At").PostBack("TimeBasedRadioList_2")
+    End Function
+
+End Module

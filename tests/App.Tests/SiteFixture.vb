@@ -35,6 +35,10 @@ Public Class SiteFixture
         Loop
     End Sub
 
+    Public Function OpenPage() As Browser
+        Return New Browser(BaseUrl).Open(PageUrl(1))
+    End Function
+
     Public Shared Function PageUrl(ByVal passwordListID As Integer) As String
         Return "admin/passwords/bulkpermissionspasswords.aspx?PasswordListID=" & passwordListID
     End Function

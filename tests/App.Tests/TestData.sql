@@ -33,3 +33,4 @@ INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, P
 INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (5, 2, 'corp\ivan', NULL, 'V');
 INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (1, 1, 'corp\mara', NULL, 'M');
 INSERT INTO PasswordsACL (PasswordID, PasswordListID, UserID, SecurityGroupID, Permissions) VALUES (4, 1, 'corp\nina', NULL, 'V');
+INSERT INTO PasswordLists VALUES (3, 'Orphan List', '\Tests\Orphan List', '', 99);
