@@ -34,7 +34,7 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Class RadComboBox
-        Inherits WebControl
+        Inherits SelectControl
         Implements IPostBackDataHandler
 
         Private ReadOnly _items As New RadComboBoxItemCollection()
@@ -45,7 +45,6 @@ Namespace Telerik.Web.UI
         Public Property MaxHeight As Unit
         Public Property DropDownWidth As Unit
         Public Property NoWrap As Boolean
-        Public Property AutoPostBack As Boolean
         Public Property CausesValidation As Boolean
         Public Property Filter As RadComboBoxFilter
         Public Property AllowCustomText As Boolean
@@ -91,20 +90,6 @@ Namespace Telerik.Web.UI
                 _items.Add(New RadComboBoxItem With {.Text = states(i), .Value = states(i + 1)})
             Next
             _selectedIndex = CInt(state.Third)
-        End Sub
-
-        Protected Overrides ReadOnly Property TagKey As HtmlTextWriterTag
-            Get
-                Return HtmlTextWriterTag.Select
-            End Get
-        End Property
-
-        Protected Overrides Sub AddAttributesToRender(ByVal writer As HtmlTextWriter)
-            writer.AddAttribute(HtmlTextWriterAttribute.Name, UniqueID)
-            If AutoPostBack AndAlso Page IsNot Nothing Then
-                writer.AddAttribute(HtmlTextWriterAttribute.Onchange, Page.ClientScript.GetPostBackEventReference(Me, ""))
-            End If
-            MyBase.AddAttributesToRender(writer)
         End Sub
 
         Protected Overrides Sub RenderContents(ByVal writer As HtmlTextWriter)

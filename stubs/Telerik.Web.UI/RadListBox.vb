@@ -146,7 +146,7 @@ Namespace Telerik.Web.UI
     End Class
 
     Public Class RadListBox
-        Inherits WebControl
+        Inherits SelectControl
         Implements IPostBackDataHandler
 
         Private ReadOnly _items As New RadListBoxItemCollection()
@@ -154,7 +154,6 @@ Namespace Telerik.Web.UI
         Public Property Skin As String
         Public Property SelectionMode As ListBoxSelectionMode
         Public Property Sort As RadListBoxSort
-        Public Property AutoPostBack As Boolean
         Public Property CausesValidation As Boolean
 
         Public Event SelectedIndexChanged As EventHandler
@@ -220,19 +219,9 @@ Namespace Telerik.Web.UI
             If Page IsNot Nothing AndAlso Enabled Then Page.RegisterRequiresPostBack(Me)
         End Sub
 
-        Protected Overrides ReadOnly Property TagKey As HtmlTextWriterTag
-            Get
-                Return HtmlTextWriterTag.Select
-            End Get
-        End Property
-
         Protected Overrides Sub AddAttributesToRender(ByVal writer As HtmlTextWriter)
-            writer.AddAttribute(HtmlTextWriterAttribute.Name, UniqueID)
             writer.AddAttribute(HtmlTextWriterAttribute.Size, "10")
             If SelectionMode = ListBoxSelectionMode.Multiple Then writer.AddAttribute(HtmlTextWriterAttribute.Multiple, "multiple")
-            If AutoPostBack AndAlso Page IsNot Nothing Then
-                writer.AddAttribute(HtmlTextWriterAttribute.Onchange, Page.ClientScript.GetPostBackEventReference(Me, ""))
-            End If
             MyBase.AddAttributesToRender(writer)
         End Sub
 
