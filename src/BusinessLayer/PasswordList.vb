@@ -15,14 +15,14 @@ Namespace Passwordstate
         ''' </summary>
         Public Shared Sub GenerateDeltaPermissionsReport(ByVal PasswordListID As Integer, ByVal PasswordID As Integer, ByVal PasswordList As String, ByVal Title As String, ByVal dataRecords As DataTable, ByVal Option1 As Boolean)
             Dim before As List(Of String) = DescribeAccess(dataRecords)
-            Dim now As List(Of String) = DescribeAccess(Password.QueryPasswordsACL(PasswordID, PasswordListID))
+            Dim after As List(Of String) = DescribeAccess(Password.QueryPasswordsACL(PasswordID, PasswordListID))
             Dim report As New System.Text.StringBuilder
             report.AppendLine("Permissions changed for the password '" & Title & "' in the Password List '" & PasswordList & "'.")
             report.AppendLine()
-            For Each entry As String In now.Except(before)
+            For Each entry As String In after.Except(before)
                 report.AppendLine("Granted: " & entry)
             Next
-            For Each entry As String In before.Except(now)
+            For Each entry As String In before.Except(after)
                 report.AppendLine("Revoked: " & entry)
             Next
             Email.SendToSignedInUser("Delta Permissions Report - " & Title, report.ToString)
