@@ -16,6 +16,7 @@ Public Class Browser
     Public Property Html As String = ""
     Public Property Status As HttpStatusCode
     Public Property Location As String
+    Public Property ContentType As String
 
     Public Sub New(ByVal baseUrl As String)
         _client = New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer(), .AllowAutoRedirect = False}) With {.BaseAddress = New Uri(baseUrl)}
@@ -29,6 +30,7 @@ Public Class Browser
     Private Sub Load(ByVal response As HttpResponseMessage, ByVal url As String)
         Status = response.StatusCode
         Location = If(response.Headers.Location Is Nothing, Nothing, response.Headers.Location.ToString())
+        ContentType = If(response.Content.Headers.ContentType Is Nothing, Nothing, response.Content.Headers.ContentType.ToString())
         Html = response.Content.ReadAsStringAsync().Result
         Dim form As Match = Regex.Match(Html, "<form\b([^>]*)>", RegexOptions.IgnoreCase)
         If Not form.Success Then Return

@@ -16,6 +16,7 @@ Public Class PageTests
     Public Sub OpenPage_ShowsTheListAndTheSites_AndTurnsAwayNonAdministrators()
         Dim page As Browser = Site.OpenPage()
         Assert.Equal(HttpStatusCode.OK, page.Status)
+        Assert.Equal("text/html; charset=utf-8", page.ContentType)
         Assert.Contains("in the Password List <strong>'Test Vault'</strong>", page.Html)
         Assert.Equal({"Internal", "Remote Office"}, page.Texts("Sites"))
         Site.Execute("DELETE FROM SecurityAdminRoles")
