@@ -106,7 +106,10 @@ Namespace Telerik.Web.UI
             If Not Enabled Then writer.AddAttribute(HtmlTextWriterAttribute.Disabled, "disabled")
             If ToolTip <> "" Then writer.AddAttribute(HtmlTextWriterAttribute.Title, ToolTip)
             If ImageUrl <> "" Then
-                writer.AddStyleAttribute("background", "url(" & owner.ResolveClientUrl(ImageUrl) & ") no-repeat 2px center")
+                ' Not the background shorthand, which would hide the selection colour; the writer adds url().
+                writer.AddStyleAttribute("background-image", owner.ResolveClientUrl(ImageUrl))
+                writer.AddStyleAttribute("background-repeat", "no-repeat")
+                writer.AddStyleAttribute("background-position", "2px center")
                 writer.AddStyleAttribute("padding-left", "18px")
             End If
             _style.AddAttributesToRender(writer)
