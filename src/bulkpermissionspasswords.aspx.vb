@@ -1018,7 +1018,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
 
 
     ''' <summary>
-    ''' Changing site clears the search results and the visible lists.
+    ''' Changing site clears the search results, the visible lists and their hidden copies.
     ''' </summary>
     Private Sub Sites_SelectedIndexChanged(ByVal sender As Object, ByVal e As RadComboBoxSelectedIndexChangedEventArgs) Handles Sites.SelectedIndexChanged
 
@@ -1027,6 +1027,10 @@ Partial Class admin_passwords_bulkpermissionspasswords
         ViewPasswordsAccessListBox.Items.Clear()
         ModifyPasswordsAccessListBox.Items.Clear()
         ListAdminAccessListBox.Items.Clear()
+
+        Hidden_ViewPasswordsAccessListBox.Items.Clear()
+        Hidden_ModifyPasswordsAccessListBox.Items.Clear()
+        Hidden_ListAdminAccessListBox.Items.Clear()
 
         ' Any site other than Internal is restricted to view rights. The Modify and list-admin
         ' buttons are disabled with a tooltip giving the reason, and choosing Internal enables

@@ -80,6 +80,8 @@ Public Class PageTests
         Assert.True(page.IsDisabled("RevokeModifyButton"))
         Assert.False(page.IsDisabled("GrantViewButton"))
         Assert.False(ChooseSite(page, "0").IsDisabled("GrantModifyButton"))
+        Assert.EndsWith("default.aspx", page.PostBack("SaveButton").Location)
+        Assert.Equal({"1:V", "2:M"}, Site.Access("UserID", "corp\ivan"))
     End Sub
 
     <Fact>
