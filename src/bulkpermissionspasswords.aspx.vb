@@ -513,20 +513,20 @@ Partial Class admin_passwords_bulkpermissionspasswords
                 ' Every change in this save applies to the one principal selected in the search
                 ' results. Its MemberType attribute picks the call shape, and its value is the
                 ' principal ID. A search result must therefore be selected when Save runs.
-                strMemberType = CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("MemberType")
+                strMemberType = SearchResultsListBox.SelectedItem.Attributes.Item("MemberType")
 
                 If strMemberType = "User Account" Then
                     ' For a user account the principal ID goes in the first of the two trailing
                     ' arguments and the group slot is empty. Both group kinds use the second slot
                     ' instead. A reset recommendation follows every revocation, whatever the
                     ' member type.
-                    Password.RemovePasswordAccess(CType(Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox), RadListBoxItem).Attributes.Item("PasswordACLID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), SearchResultsListBox.SelectedValue, "")
+                    Password.RemovePasswordAccess(Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Attributes.Item("PasswordACLID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), SearchResultsListBox.SelectedValue, "")
                     Email.RecommendPasswordReset(Session("PasswordListID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Session("PasswordList"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, "")
                 ElseIf strMemberType = "Active Directory Security Group" Then
-                    Password.RemovePasswordAccess(CType(Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox), RadListBoxItem).Attributes.Item("PasswordACLID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
+                    Password.RemovePasswordAccess(Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Attributes.Item("PasswordACLID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
                     Email.RecommendPasswordReset(Session("PasswordListID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Session("PasswordList"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, "")
                 ElseIf strMemberType = "Local Security Group" Then
-                    Password.RemovePasswordAccess(CType(Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox), RadListBoxItem).Attributes.Item("PasswordACLID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
+                    Password.RemovePasswordAccess(Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Attributes.Item("PasswordACLID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
                     Email.RecommendPasswordReset(Session("PasswordListID"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Session("PasswordList"), Hidden_ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, "")
                 End If
 
@@ -550,16 +550,16 @@ Partial Class admin_passwords_bulkpermissionspasswords
                     dataRecords = Password.QueryPasswordsACL(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Session("PasswordListID"))
                 End If
 
-                strMemberType = CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("MemberType")
+                strMemberType = SearchResultsListBox.SelectedItem.Attributes.Item("MemberType")
 
                 If strMemberType = "User Account" Then
-                    Password.RemovePasswordAccess(CType(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox), RadListBoxItem).Attributes.Item("PasswordACLID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), SearchResultsListBox.SelectedValue, "")
+                    Password.RemovePasswordAccess(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Attributes.Item("PasswordACLID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), SearchResultsListBox.SelectedValue, "")
                     Email.RecommendPasswordReset(Session("PasswordListID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Session("PasswordList"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, "")
                 ElseIf strMemberType = "Active Directory Security Group" Then
-                    Password.RemovePasswordAccess(CType(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox), RadListBoxItem).Attributes.Item("PasswordACLID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
+                    Password.RemovePasswordAccess(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Attributes.Item("PasswordACLID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
                     Email.RecommendPasswordReset(Session("PasswordListID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Session("PasswordList"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, "")
                 ElseIf strMemberType = "Local Security Group" Then
-                    Password.RemovePasswordAccess(CType(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox), RadListBoxItem).Attributes.Item("PasswordACLID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
+                    Password.RemovePasswordAccess(Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Attributes.Item("PasswordACLID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordListID"), Session("PasswordList"), "", SearchResultsListBox.SelectedValue)
                     Email.RecommendPasswordReset(Session("PasswordListID"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Session("PasswordList"), Hidden_ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, "")
                 End If
 
@@ -585,7 +585,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
                     dataRecords = Password.QueryPasswordsACL(ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, Session("PasswordListID"))
                 End If
 
-                strMemberType = CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("MemberType")
+                strMemberType = SearchResultsListBox.SelectedItem.Attributes.Item("MemberType")
 
                 ' For User Accounts from the External Site Password List
                 If strMemberType = "User Account" Then
@@ -596,12 +596,12 @@ Partial Class admin_passwords_bulkpermissionspasswords
                     If Password.GrantPasswordAccess("User Account", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordList"), "", "V", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
                     End If
                 ElseIf strMemberType = "Active Directory Security Group" Then
-                    If Password.GrantPasswordAccess("Active Directory Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordList"), CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Text, "V", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
+                    If Password.GrantPasswordAccess("Active Directory Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordList"), SearchResultsListBox.SelectedItem.Text, "V", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
                     End If
                 Else
                     ' For Local Security Groups from the External Site Password List
                     If strMemberType = "Local Security Group" Then
-                        If Password.GrantPasswordAccess("Local Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordList"), CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Text, "V", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
+                        If Password.GrantPasswordAccess("Local Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Value, ViewPasswordsAccessListBox.Items(intIndex_ViewPasswordsAccessListBox).Text, Session("PasswordList"), SearchResultsListBox.SelectedItem.Text, "V", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
                         End If
                     End If
                 End If
@@ -623,7 +623,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
                     dataRecords = Password.QueryPasswordsACL(ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, Session("PasswordListID"))
                 End If
 
-                strMemberType = CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("MemberType")
+                strMemberType = SearchResultsListBox.SelectedItem.Attributes.Item("MemberType")
 
                 ' For User Accounts from the External Site Password List
                 If strMemberType = "User Account" Then
@@ -631,12 +631,12 @@ Partial Class admin_passwords_bulkpermissionspasswords
                     If Password.GrantPasswordAccess("User Account", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordList"), "", "M", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
                     End If
                 ElseIf strMemberType = "Active Directory Security Group" Then
-                    If Password.GrantPasswordAccess("Active Directory Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordList"), CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Text, "M", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
+                    If Password.GrantPasswordAccess("Active Directory Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordList"), SearchResultsListBox.SelectedItem.Text, "M", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
                     End If
                 Else
                     ' For Local Security Groups from the External Site Password List
                     If strMemberType = "Local Security Group" Then
-                        If Password.GrantPasswordAccess("Local Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordList"), CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Text, "M", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
+                        If Password.GrantPasswordAccess("Local Security Group", SearchResultsListBox.SelectedValue, Session("PasswordListID"), ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Value, ModifyPasswordsAccessListBox.Items(intIndex_ModifyPasswordsAccessListBox).Text, Session("PasswordList"), SearchResultsListBox.SelectedItem.Text, "M", strResetPasswordExpiration, TBA_AccessExpiresOnPasswordChange.Checked, AccessNotes.Text, OneTimeAccess.Checked, enablePasswordExpiration) = True Then
                         End If
                     End If
                 End If
@@ -756,10 +756,10 @@ Partial Class admin_passwords_bulkpermissionspasswords
     Protected Sub SearchResultsListBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchResultsListBox.SelectedIndexChanged
 
         ' Users are looked up by the item's Value, groups by its SecurityGroupID attribute.
-        If CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("MemberType") = "User Account" Then
+        If SearchResultsListBox.SelectedItem.Attributes.Item("MemberType") = "User Account" Then
             QueryPasswordAccessForUser(SearchResultsListBox.SelectedValue)
         Else
-            QueryPasswordAccessForSecurityGroup(CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("SecurityGroupID"))
+            QueryPasswordAccessForSecurityGroup(SearchResultsListBox.SelectedItem.Attributes.Item("SecurityGroupID"))
         End If
 
     End Sub
@@ -1012,7 +1012,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
     ''' </summary>
     Protected Sub ViewDetailsButton_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles ViewDetailsButton.Click
 
-        Session("SecurityGroupID") = CType(SearchResultsListBox.SelectedItem, RadListBoxItem).Attributes.Item("SecurityGroupID")
+        Session("SecurityGroupID") = SearchResultsListBox.SelectedItem.Attributes.Item("SecurityGroupID")
 
     End Sub
 
