@@ -41,8 +41,6 @@ Partial Class admin_passwords_bulkpermissionspasswords
     ''' </summary>
     Sub QueryPasswordStrengthPolicy(ByVal PasswordStrengthPolicyID As Integer)
 
-        Dim strTitle As String = ""
-
         Dim objData As DataTable
         objData = New DataTable
 
@@ -161,9 +159,8 @@ Partial Class admin_passwords_bulkpermissionspasswords
 
         If SearchTextBox.Text <> "" Then
 
-            Dim strTitle, strUserID As String
+            Dim strUserID As String
 
-            strTitle = ""
             strUserID = ""
 
             Dim objData As DataTable
@@ -254,10 +251,8 @@ Partial Class admin_passwords_bulkpermissionspasswords
 
         If SearchTextBox.Text <> "" Then
 
-            Dim strTitle As String
             Dim strText As String
 
-            strTitle = ""
             strText = ""
 
             Dim objData As DataTable
@@ -428,13 +423,12 @@ Partial Class admin_passwords_bulkpermissionspasswords
 
         Dim dataRecords As DataTable
         Dim enablePasswordExpiration As Boolean
-        Dim timeBasedOption, strResetPasswordExpiration, strOperationalData, strMemberType As String
-        Dim intIndex_ViewPasswordsAccessListBox, intIndex_ModifyPasswordsAccessListBox, intIndex_ListAdminAccessListBox, intPasswordListsACLID As Integer
+        Dim timeBasedOption, strResetPasswordExpiration, strMemberType As String
+        Dim intIndex_ViewPasswordsAccessListBox, intIndex_ModifyPasswordsAccessListBox As Integer
 
         enablePasswordExpiration = False
         timeBasedOption = TimeBasedRadioList.SelectedValue
         strResetPasswordExpiration = ""
-        strOperationalData = ""
         dataRecords = New DataTable
 
         ' If we're granting access to Passwords we need to collect the value of ResetPasswordAccessExpires 
@@ -663,8 +657,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
     Protected Function ListBoxContains(ByVal myRadListBox As RadListBox, ByVal intValue As Integer) As Boolean
 
         Dim blnFound As Boolean = False
-        Dim intCount, intIndex As Integer
-        intCount = 0
+        Dim intIndex As Integer
 
         For intIndex = 0 To myRadListBox.Items.Count - 1
             If myRadListBox.Items(intIndex).Value = intValue Then
@@ -780,10 +773,6 @@ Partial Class admin_passwords_bulkpermissionspasswords
         Hidden_ViewPasswordsAccessListBox.Items.Clear()
         Hidden_ModifyPasswordsAccessListBox.Items.Clear()
         Hidden_ListAdminAccessListBox.Items.Clear()
-
-        Dim strPasswordTitle, strPasswordDescription As String
-        strPasswordTitle = ""
-        strPasswordDescription = ""
 
         Dim objData, objData2 As DataTable
 
@@ -904,10 +893,6 @@ Partial Class admin_passwords_bulkpermissionspasswords
         Hidden_ViewPasswordsAccessListBox.Items.Clear()
         Hidden_ModifyPasswordsAccessListBox.Items.Clear()
         Hidden_ListAdminAccessListBox.Items.Clear()
-
-        Dim strPasswordTitle, strPasswordDescription As String
-        strPasswordTitle = ""
-        strPasswordDescription = ""
 
         Dim objData, objData2 As DataTable
 
