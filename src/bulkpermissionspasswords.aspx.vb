@@ -815,7 +815,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
 
                         If objRow.Item("PasswordID").ToString = objRow2.Item("PasswordID").ToString Then
 
-                            liPasswordsListItem.ToolTip = objRow.Item("Description") & Chr(13) & "(Tree Path = " & objRow.Item("TreePath").ToString & ")"
+                            liPasswordsListItem.ToolTip = objRow.Item("Description") & vbCr & "(Tree Path = " & objRow.Item("TreePath").ToString & ")"
 
                             If objRow2.Item("ImageFileName").ToString = "" Then
                                 liPasswordsListItem.ImageUrl = "~/images/bullet_key.png"
@@ -853,7 +853,7 @@ Partial Class admin_passwords_bulkpermissionspasswords
                 If blnItemAdded = False Then
 
                     liPasswordsAccessListItem = New RadListBoxItem(objRow.Item("Title").ToString, objRow.Item("PasswordID").ToString)
-                    liPasswordsAccessListItem.ToolTip = objRow.Item("Description") & Chr(13) & "(Tree Path = " & objRow.Item("TreePath").ToString & ")"
+                    liPasswordsAccessListItem.ToolTip = objRow.Item("Description") & vbCr & "(Tree Path = " & objRow.Item("TreePath").ToString & ")"
 
                     If objRow.Item("PasswordListImage").ToString = "" Then
                         liPasswordsAccessListItem.ImageUrl = "~/images/bullet_key.png"
