@@ -156,7 +156,7 @@ Partial Public Class admin_passwords_bulkpermissionspasswords_aspx
         Dim __ctrl As System.Web.UI.Control
 
         __ctrl = Me.__BuildControl__control85()
-        Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = ctrl
         __parser.AddParsedSubObject(__ctrl)
 
         __ctrl = Me.__BuildControlListAdminAccessListBox()
@@ -270,7 +270,7 @@ Partial Public Class admin_passwords_bulkpermissionspasswords_aspx
         Dim __ctrl As System.Web.UI.Control
 
         __ctrl = Me.__BuildControl__control56()
-        Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = ctrl
         __parser.AddParsedSubObject(__ctrl)
 
         __ctrl = Me.__BuildControlRadCodeBlock1()
@@ -449,7 +449,7 @@ Partial Public Class admin_passwords_bulkpermissionspasswords_aspx
 
         Dim __ctrl As System.Web.UI.Control
         __ctrl = Me.__BuildControl__control92()
-        Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = ctrl
         __parser.AddParsedSubObject(__ctrl)
 
 

@@ -238,7 +238,7 @@ Namespace ASP
             ' Children are added in markup order: style, stylesheet link, the two script tags,
             ' title, litHead, then the two code blocks. Render order follows add order, so the
             ' jQuery script tag stays ahead of the second script tag and the pageLoad script.
-            Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+            Dim __parser As System.Web.UI.IParserAccessor = __ctrl
             __parser.AddParsedSubObject(__ctrl1)
             __ctrl2 = Me.__BuildControl__control4()
             __parser.AddParsedSubObject(__ctrl2)
